@@ -38,20 +38,21 @@ Module Module2
     Public BtmMerge As Integer = 60
     ''' <summary>
     ''' The ANSI ("A") entry points are declared, so section, key and value strings pass through the
-    ''' system code page.
+    ''' system code page. The strings that only go in are marshalled as LPStr: Mono copies a plain ByVal
+    ''' String back after the call, cutting its multibyte characters.
     ''' </summary>
     Public Declare Function WritePrivateProfileString Lib "KERNEL32.DLL" Alias "WritePrivateProfileStringA" _
-      (ByVal lpAppName As String, ByVal lpKeyName As String, _
-       ByVal lpString As String, ByVal lpFileName As String) As Integer
+      (<Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpAppName As String, <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpKeyName As String, _
+       <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpString As String, <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpFileName As String) As Integer
 
     Public Declare Function GetPrivateProfileString Lib "KERNEL32.DLL" _
     Alias "GetPrivateProfileStringA" _
-    (ByVal lpAppName As String, _
-    ByVal lpKeyName As String, _
-    ByVal lpDefValue As String, _
+    (<Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpAppName As String, _
+    <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpKeyName As String, _
+    <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpDefValue As String, _
     ByVal lpReturnedString As String, _
     ByVal nSize As Integer, _
-    ByVal lpFileName As String) As Integer
+    <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpFileName As String) As Integer
     Public HabaRatio As Single = 1.0F    '印刷時の幅--1.0F=見たまま、ー1.1=1.1倍、-0.9=0.9倍
     Public PrintPropIndex As Integer
     Public PageCount As Integer
