@@ -354,7 +354,11 @@ Public Class frmDoso
         Try
             '起動する実行ファイルの指定
             With si
-                .FileName = f
+                ' Mono's shell start fails for a document whenever xdg-open is installed, so the PDF
+                ' goes to xdg-open, which opens it with the desktop's file association.
+                .FileName = "xdg-open"
+                .Arguments = """" & f & """"
+                .UseShellExecute = False
                 '未設定の場合、既定でfalse
                 .CreateNoWindow = False
                 '未設定の場合、既定でNormal
