@@ -44,17 +44,19 @@ Public Class SearchTests
         Dim many = Enumerable.Range(1, 80).Select(Function(i) Graduate(1230000 + i, 75, "卒業生" & i, "ｿﾂｷﾞｮｳｾｲ", 1, "")).ToArray()
         WriteAlumni(Dir, many)
         For Each reply In {"キャンセル", "印刷"}
-            Dim pages As New PreviewPrintController
+            Dim pages() As PreviewPageInfo = {}
             Run(Sub()
                     My.frmDoso.Show()
                     My.frmFind.Show()
                     My.frmFind.Button1.PerformClick()
                     My.frmFind.Button2.PerformClick()
                     My.frmSum.ToolStripComboBox1.SelectedIndex = 1
-                    My.frmSum.PrintDocument1.PrintController = pages
                     My.frmSum.ToolStripButton1.PerformClick()
+                    ' The pages that went to the printer, each drawn on a bitmap first.
+                    Dim printed = TryCast(My.frmSum.PrintDocument1.PrintController, PreviewPrintController)
+                    If printed IsNot Nothing Then pages = printed.GetPreviewPageInfo()
                 End Sub, Sub(f) Press(f, reply))
-            Assert.Equal(If(reply = "印刷", 2, 0), pages.GetPreviewPageInfo().Length)
+            Assert.Equal(If(reply = "印刷", 2, 0), pages.Length)
         Next
     End Sub
 End Class
