@@ -2,8 +2,7 @@ Public Class EditTests
     Inherits Ui
 
     Public Sub New()
-        WriteAlumni(Dir, Graduate(1230001, 75, "山田太郎", "ﾔﾏﾀﾞ ﾀﾛｳ", 1, "テスト大学"),
-                    Graduate(1240002, 76, "山本花子", "ﾔﾏﾓﾄ ﾊﾅｺ", 2, "サンプル短大"))
+        WriteAlumni(Dir, Three())
     End Sub
 
     Private Sub Change(password As String, address As String)

@@ -4,9 +4,7 @@ Public Class MainWindowTests
     Inherits Ui
 
     Public Sub New()
-        WriteAlumni(Dir, Graduate(1230001, 75, "山田太郎", "ﾔﾏﾀﾞ ﾀﾛｳ", 1, "テスト大学"),
-                    Graduate(1240002, 76, "山本花子", "ﾔﾏﾓﾄ ﾊﾅｺ", 2, "サンプル短大"),
-                    Graduate(1230003, 75, "佐藤次郎", "ｻﾄｳ ｼﾞﾛｳ", 1, "テスト大学"))
+        WriteAlumni(Dir, Three())
         Using b As New Bitmap(30, 40)
             b.Save(Dir & "1230001.jpg", Imaging.ImageFormat.Jpeg)
         End Using

@@ -4,9 +4,7 @@ Public Class SearchTests
     Inherits Ui
 
     Public Sub New()
-        WriteAlumni(Dir, Graduate(1230001, 75, "山田太郎", "ﾔﾏﾀﾞ ﾀﾛｳ", 1, "テスト大学"),
-                    Graduate(1240002, 76, "山本花子", "ﾔﾏﾓﾄ ﾊﾅｺ", 2, "サンプル短大"),
-                    Graduate(1230003, 75, "佐藤次郎", "ｻﾄｳ ｼﾞﾛｳ", 1, "テスト大学"))
+        WriteAlumni(Dir, Three())
     End Sub
 
     Private Shared Function Rows(g As DataGridView) As String()

@@ -47,6 +47,15 @@ Public MustInherit Class Ui
         Return g
     End Function
 
+    ''' <summary>
+    ''' Three graduates: 山田 (75回生) and 山本 (76回生), read や…, and 佐藤 (75回生).
+    ''' </summary>
+    Friend Shared Function Three() As douso()
+        Return {Graduate(1230001, 75, "山田太郎", "ﾔﾏﾀﾞ ﾀﾛｳ", 1, "テスト大学"),
+                Graduate(1240002, 76, "山本花子", "ﾔﾏﾓﾄ ﾊﾅｺ", 2, "サンプル短大"),
+                Graduate(1230003, 75, "佐藤次郎", "ｻﾄｳ ｼﾞﾛｳ", 1, "テスト大学")}
+    End Function
+
     ''' <summary>Writes the alumni files (DOSO.DAT and its index) of a folder, record 1 first.</summary>
     Friend Shared Sub WriteAlumni(folder As String, ParamArray g() As douso)
         FileOpen(41, folder & "DOSOIDX.DAT", OpenMode.Random, OpenAccess.ReadWrite, OpenShare.Shared, Len(New DosoIndex))
@@ -64,13 +73,12 @@ Public MustInherit Class Ui
     End Function
 
     ''' <summary>
-    ''' Runs body on a new STA thread, so that the program's default form instances are new, as at a
-    ''' start, with the module's values as at a start. Each modal dialog that opens meanwhile goes to answer; a message box's text is kept
-    ''' in Messages first.
+    ''' Runs body as a new start of the program would: on a new STA thread, so that the default form
+    ''' instances are new, and with the module's values as at a start. Each modal dialog that opens
+    ''' meanwhile goes to answer (OK when there is none); a message box's text is kept in Messages.
     ''' </summary>
     Protected Sub Run(body As Action, Optional answer As Action(Of Form) = Nothing)
         Dim err As Exception = Nothing
-        ' The module's values as a new start of the program has them.
         DataSu = 0
         PassOK = False
         Dim t As New Threading.Thread(
@@ -97,7 +105,6 @@ Public MustInherit Class Ui
                     err = ex
                 End Try
                 tm.Stop()
-                FileClose()
                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
                     f.Dispose()
                 Next
