@@ -1,5 +1,6 @@
 Imports System.IO
 Imports System.Drawing.Printing
+Imports System.Runtime.InteropServices
 
 Module Module2
     '--印刷用フォント
@@ -42,17 +43,17 @@ Module Module2
     ''' String back after the call, cutting its multibyte characters.
     ''' </summary>
     Public Declare Function WritePrivateProfileString Lib "KERNEL32.DLL" Alias "WritePrivateProfileStringA" _
-      (<Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpAppName As String, <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpKeyName As String, _
-       <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpString As String, <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpFileName As String) As Integer
+      (<MarshalAs(UnmanagedType.LPStr)> ByVal lpAppName As String, <MarshalAs(UnmanagedType.LPStr)> ByVal lpKeyName As String, _
+       <MarshalAs(UnmanagedType.LPStr)> ByVal lpString As String, <MarshalAs(UnmanagedType.LPStr)> ByVal lpFileName As String) As Integer
 
     Public Declare Function GetPrivateProfileString Lib "KERNEL32.DLL" _
     Alias "GetPrivateProfileStringA" _
-    (<Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpAppName As String, _
-    <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpKeyName As String, _
-    <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpDefValue As String, _
+    (<MarshalAs(UnmanagedType.LPStr)> ByVal lpAppName As String, _
+    <MarshalAs(UnmanagedType.LPStr)> ByVal lpKeyName As String, _
+    <MarshalAs(UnmanagedType.LPStr)> ByVal lpDefValue As String, _
     ByVal lpReturnedString As String, _
     ByVal nSize As Integer, _
-    <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpFileName As String) As Integer
+    <MarshalAs(UnmanagedType.LPStr)> ByVal lpFileName As String) As Integer
     Public HabaRatio As Single = 1.0F    '印刷時の幅--1.0F=見たまま、ー1.1=1.1倍、-0.9=0.9倍
     Public PrintPropIndex As Integer
     Public PageCount As Integer
