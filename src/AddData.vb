@@ -233,7 +233,7 @@ Public Class AddData
     Sub KanriTrs()
         Dim Filename As String = SeitoDrv & "ｺﾒﾝﾄ1.DAT"
         If System.IO.File.Exists(Filename) = False OrElse FileLen(Filename) = 0 Then Exit Sub
-        FileClose()
+        FileClose(11)
         FileOpen(11, Filename, OpenMode.Random, OpenAccess.ReadWrite, OpenShare.Shared, Len(olddd1))
 
         If FileLen(Filename) / (ClassMax * 50) <= 400 Then

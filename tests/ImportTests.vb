@@ -14,8 +14,8 @@ Public Class ImportTests
     ''' A folder of management files of 回生 77 with two classes of 50 record slots: students in
     ''' slots 1 to 3 of class 1 (the third without a sex) and slot 1 of class 2.
     ''' </summary>
-    Private Function Kanri() As String
-        Dim k = Dir & "kanri/"
+    Private Function Kanri(name As String) As String
+        Dim k = Dir & name & "/"
         Directory.CreateDirectory(k)
         File.WriteAllLines(k & "KANRI.INI", {"[kanri]", "回生=77", "クラス数=2", "[担任]", "1-1=一組先生", "2-1=二組先生", "3-1=三組先生", "3-2=別の先生"})
         Dim s = {New Seitokanri With {.ID = 1250001, .Seito = "青木一郎", .kana = "ｱｵｷ ｲﾁﾛｳ", .sex = 1, .Address = "本町1-2", .GakuNo = {101, 101, 101}},
@@ -38,20 +38,25 @@ Public Class ImportTests
         Return k
     End Function
 
-    Private Sub Import(answer As Action(Of AddData))
+    ''' <summary>
+    ''' データ取込 after the login: answer works AddData, reply answers its message boxes, and
+    ''' after runs in the main window once AddData has closed.
+    ''' </summary>
+    Private Sub Import(answer As Action(Of AddData), Optional reply As String = "Yes", Optional after As Action = Nothing)
         Run(Sub()
                 My.frmDoso.Show()
                 My.frmDoso.ToolStripButton2.PerformClick()
+                If after IsNot Nothing Then after()
             End Sub,
             Sub(f)
-                If TypeOf f Is AddData Then answer(CType(f, AddData)) Else Login("himitsu")(f)
+                If TypeOf f Is AddData Then answer(CType(f, AddData)) Else Login("himitsu", reply)(f)
             End Sub)
     End Sub
 
     <Fact>
     Public Sub ImportAddsEachStudentOnceAndKeepsTheFolder()
         WriteAlumni(Dir, Graduate(1250002, 77, "旧姓二美", "ｷｭｳ ﾌﾀﾐ", 2, ""))
-        Dim k = Kanri()
+        Dim k = Kanri("kanri")
         Import(Sub(a)
                    a.TextBox1.Text = k
                    a.Button2.PerformClick()
@@ -83,21 +88,26 @@ Public Class ImportTests
     End Sub
 
     <Fact>
-    Public Sub OtherFoldersAndOldLayoutsAreRefused()
+    Public Sub CancelledOrRefusedImportsChangeNothing()
         WriteAlumni(Dir, Graduate(1230001, 75, "山田太郎", "ﾔﾏﾀﾞ ﾀﾛｳ", 1, "テスト大学"))
-        Dim old = Kanri()
+        Dim k = Kanri("kanri")
+        Dim old = Kanri("old")
         File.Delete(old & KanriFiles(2))
         Put(old & KanriFiles(2), New OldChousasho, 100)
         Import(Sub(a)
+                   a.TextBox1.Text = k
+                   a.Button2.PerformClick()
                    a.TextBox1.Text = Dir
                    a.Button2.PerformClick()
                    a.TextBox1.Text = old
                    a.Button2.PerformClick()
+               End Sub, "No",
+               Sub()
+                   Assert.Equal("1", My.frmDoso.ToolStripStatusLabel1.Text)
+                   My.frmDoso.ComboBox1.Text = "や"
+                   My.frmDoso.ListBox1.SelectedIndex = 0
+                   Assert.Equal("山田太郎", My.frmDoso.LabelName.Text)
                End Sub)
-        Assert.Equal({"管理ファイルではありません", "NorreRexで調査書ファイルを更新してください"}, Messages)
-        Run(Sub()
-                My.frmDoso.Show()
-                Assert.Equal("1", My.frmDoso.ToolStripStatusLabel1.Text)
-            End Sub)
+        Assert.Equal({"77回生の管理ファイルのデータを追加します", "管理ファイルではありません", "NorreRexで調査書ファイルを更新してください"}, Messages)
     End Sub
 End Class
