@@ -41,7 +41,6 @@ Public Class ImagePrintController
         MyBase.OnEndPrint(document, e)
         Dim pages() As PreviewPageInfo = GetPreviewPageInfo()
         Dim n As Integer = 0
-        If e.Cancel OrElse pages.Length = 0 Then Exit Sub
         Using paper As New PrintDocument
             paper.PrinterSettings = document.PrinterSettings
             paper.DefaultPageSettings = document.DefaultPageSettings
