@@ -3,13 +3,6 @@ Imports System.IO
 Public Class ImportTests
     Inherits Ui
 
-    ''' <summary>Puts one record into a management file.</summary>
-    Private Shared Sub Put(Of T As Structure)(file As String, v As T, rec As Integer)
-        FileOpen(51, file, OpenMode.Random, OpenAccess.ReadWrite, OpenShare.Shared, Len(v))
-        FilePut(51, v, rec)
-        FileClose(51)
-    End Sub
-
     ''' <summary>
     ''' A folder of management files of 回生 77 with two classes of 50 record slots: students in
     ''' slots 1 to 3 of class 1 (the third without a sex) and slot 1 of class 2.

@@ -56,15 +56,19 @@ Public MustInherit Class Ui
                 Graduate(1230003, 75, "佐藤次郎", "ｻﾄｳ ｼﾞﾛｳ", 1, "テスト大学")}
     End Function
 
+    ''' <summary>Puts one record into a random-access file.</summary>
+    Friend Shared Sub Put(Of T As Structure)(file As String, v As T, rec As Integer)
+        FileOpen(51, file, OpenMode.Random, OpenAccess.ReadWrite, OpenShare.Shared, Len(v))
+        FilePut(51, v, rec)
+        FileClose(51)
+    End Sub
+
     ''' <summary>Writes the alumni files (DOSO.DAT and its index) of a folder, record 1 first.</summary>
     Friend Shared Sub WriteAlumni(folder As String, ParamArray g() As douso)
-        FileOpen(41, folder & "DOSOIDX.DAT", OpenMode.Random, OpenAccess.ReadWrite, OpenShare.Shared, Len(New DosoIndex))
-        FileOpen(42, folder & "DOSO.DAT", OpenMode.Random, OpenAccess.ReadWrite, OpenShare.Shared, Len(New douso))
         For i = 0 To g.Length - 1
-            FilePut(41, New DosoIndex With {.id = g(i).ID, .kana = g(i).kana}, i + 1)
-            FilePut(42, g(i), i + 1)
+            Put(folder & "DOSOIDX.DAT", New DosoIndex With {.id = g(i).ID, .kana = g(i).kana}, i + 1)
+            Put(folder & "DOSO.DAT", g(i), i + 1)
         Next
-        FileClose(41, 42)
     End Sub
 
     ''' <summary>The names in the main window's list, without their padding.</summary>
