@@ -22,7 +22,7 @@ Public Class AddData
         KanriTrs()
         ChousaTrs()
         If exeOK = False Then
-            Call Dispose()
+            Close()
             Exit Sub
         End If
 

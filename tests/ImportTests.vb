@@ -96,6 +96,7 @@ Public Class ImportTests
                    a.Button2.PerformClick()
                End Sub, "No",
                Sub()
+                   Assert.True(My.frmDoso.Enabled)
                    Assert.Equal("1", My.frmDoso.ToolStripStatusLabel1.Text)
                    My.frmDoso.ComboBox1.Text = "や"
                    My.frmDoso.ListBox1.SelectedIndex = 0
