@@ -103,6 +103,8 @@ Public Class frmDoso
             End If
 
         Next
+        ' MemoText is also the memo that SheetPrt prints under a table, so no reading is left in it.
+        MemoText = ""
         ToolStripStatusLabel3.Text = ListBox2.Items.Count
         ListBox1.Visible = True
     End Sub
