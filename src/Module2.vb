@@ -299,7 +299,9 @@ Module Module2
                                                  DrawYY - Heightscale / 2, _
                                                  CInt(MKogakeHaba), _
                                                  CInt(Barimage.Height * MKogakeHaba / Barimage.Width))
+                            Barimage.Dispose()
                         End If
+                        DrawXX = DrawXX + MKogakeHaba
                     Else
                         Tempstr = G.Item(S1, Itemp).Value
                         ' With PhotoPrt, text cells are left blank but keep their width.

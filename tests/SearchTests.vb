@@ -1,4 +1,5 @@
 Imports System.Drawing.Printing
+Imports System.Drawing
 
 Public Class SearchTests
     Inherits Ui
@@ -56,5 +57,28 @@ Public Class SearchTests
                 End Sub, Sub(f) Press(f, reply))
             Assert.Equal(If(reply = "印刷", 2, 0), pages.Length)
         Next
+        ' Only the table prints, with no reading from the main window's list under it, and a
+        ' picture column keeps its width: the text after it prints to its right.
+        Run(Sub()
+                My.frmDoso.Show()
+                Dim grid As New DataGridView With {.AllowUserToAddRows = False}
+                grid.Columns.Add(New DataGridViewImageColumn With {.HeaderText = "写真", .Width = 100})
+                grid.Columns.Add("氏名", "氏名")
+                grid.Columns(1).Width = 100
+                grid.Rows.Add(Nothing, "")
+                Dim page = Function()
+                               Dim bmp As New Bitmap(800, 600)
+                               Using g = Graphics.FromImage(bmp)
+                                   g.Clear(Color.White)
+                                   SheetPrt(grid, Nothing, New PrintPageEventArgs(g, New Rectangle(0, 0, 800, 600), New Rectangle(0, 0, 800, 600), Nothing))
+                               End Using
+                               Return bmp
+                           End Function
+                Dim blank = page()
+                grid.Item(1, 0).Value = "卒業生"
+                Dim named = page()
+                Dim left = Enumerable.Range(0, 800).First(Function(x) Enumerable.Range(0, 600).Any(Function(y) blank.GetPixel(x, y) <> named.GetPixel(x, y)))
+                Assert.InRange(left, Leftmerge + 100, 800)
+            End Sub)
     End Sub
 End Class
