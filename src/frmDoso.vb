@@ -308,6 +308,8 @@ Public Class frmDoso
 
     Private Sub photoDisp(ByVal r)
         Dim fname As String
+        ' The photo shown before is released once another takes its place, unlocking its file.
+        Dim oldImage As Image = PictureBox1.Image
         If r <= 0 Then
             PictureBox1.Image = Nothing
         Else
@@ -324,6 +326,7 @@ Public Class frmDoso
                 PictureBox1.Image = Nothing
             End If
         End If
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
