@@ -27,9 +27,8 @@ Public Class AddData
         End If
 
         i = MessageBox.Show(kai1 & "回生の管理ファイルのデータを追加します", "管理ファイルの取り込み", MessageBoxButtons.YesNo)
-        ' A result of 6 is DialogResult.Yes; any other answer cancels before any alumni file is
-        ' opened.
-        If i <> 6 Then
+        ' Any answer other than Yes cancels before any alumni file is opened.
+        If i <> DialogResult.Yes Then
             Exit Sub
         End If
         Call DosoOpen()
@@ -60,24 +59,24 @@ Public Class AddData
             dd4 = f14
 
             sID = SeitoData.ID
-            Gaku = ikInt((sID / 10000))
+            Gaku = ikInt(sID / 10000)
             If Gaku <= 0 Then
                 Continue For
-                End If
+            End If
             k = sID - Gaku * 10000
 
             ' k is the part of the ID below Gaku * 10000; records with k outside 1 to 1300, a
             ' blank kana or a sex other than 1 or 2 are skipped.
             If k <= 0 Or k > 1300 Then
                 Continue For
-                End If
+            End If
             If TextUp(SeitoData.kana) = "" Then
                 Continue For
-                End If
+            End If
             m = SeitoData.sex
             If m <> 1 And m <> 2 Then
                 Continue For
-                End If
+            End If
 
             ' By default the record goes to the next free slot; a matching ID replaces this with
             ' that entry's existing record number.
@@ -179,8 +178,7 @@ Public Class AddData
                 ' Dividing by 100 gives the class, e.g. GakuNo 312 gives 3.12 and so class 3 for
                 ' Tannin.
                 Gaku = ikInt(k / 100)
-                Tempstr = Tannin(m, Gaku)
-                DosoData.HRtannin(m) = Tempstr
+                DosoData.HRtannin(m) = Tannin(m, Gaku)
             Next m
             FilePut(22, DosoData, DataSu1)
             ' DataSu grows only for appended records, never for overwritten ones.
@@ -228,7 +226,6 @@ Public Class AddData
             exeOK = False
         End If
         FileClose(2)
-        Exit Sub
     End Sub
     Sub KanriTrs()
         Dim Filename As String = SeitoDrv & "ｺﾒﾝﾄ1.DAT"
