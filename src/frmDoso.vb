@@ -2,7 +2,7 @@ Public Class frmDoso
     Dim REC As Integer
     Dim ID As Integer
 
-    Private Sub DosoMenu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmDoso_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ToolStripButton1.Image = ImageList1.Images(14)
         ToolStripButton2.Image = ImageList1.Images(20)
         ToolStripButton3.Image = ImageList1.Images(1)
@@ -306,7 +306,7 @@ Public Class frmDoso
         Button1.Enabled = r > 0
     End Sub
 
-    Private Sub photoDisp(ByVal r)
+    Private Sub photoDisp(ByVal r As Integer)
         Dim fname As String
         ' The photo shown before is released once another takes its place, unlocking its file.
         Dim oldImage As Image = PictureBox1.Image
@@ -320,7 +320,7 @@ Public Class frmDoso
             fname = photoDrv & dIndex.id & ".jpg"
             If System.IO.File.Exists(fname) Then
                 ' Image.FromFile keeps the file locked while the image is in use.
-                PictureBox1.Image = System.Drawing.Image.FromFile(CStr(fname))
+                PictureBox1.Image = System.Drawing.Image.FromFile(fname)
                 PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
             Else
                 PictureBox1.Image = Nothing
@@ -353,16 +353,13 @@ Public Class frmDoso
         Dim si As New System.Diagnostics.ProcessStartInfo()
         'Processオブジェクトを作成
         Dim p As New System.Diagnostics.Process()
-        Dim ar As New System.Collections.ArrayList()
-        '実行ファイルのパス
-        Dim f As String = pdfName
         Try
             '起動する実行ファイルの指定
             With si
                 ' Mono's shell start fails for a document whenever xdg-open is installed, so the PDF
                 ' goes to xdg-open, which opens it with the desktop's file association.
                 .FileName = "xdg-open"
-                .Arguments = """" & f & """"
+                .Arguments = """" & pdfName & """"
                 .UseShellExecute = False
                 '未設定の場合、既定でfalse
                 .CreateNoWindow = False
@@ -397,10 +394,8 @@ Public Class frmDoso
         If Not PassOK Then frmLogin.ShowDialog()
         If Not PassOK Then Exit Sub
         Dim iAns As Integer
-        ' MessageBox.Show returns a DialogResult. Comparing it with MsgBoxResult.Yes works because
-        ' both use the value 6.
         iAns = MessageBox.Show("データの変更を保存しますか。", "データの保存", MessageBoxButtons.YesNo)
-        If iAns = MsgBoxResult.Yes Then
+        If iAns = DialogResult.Yes Then
             ' The record is read again so that every field not edited on this form is written back
             ' unchanged. Only the fields below are replaced.
             FileGet(22, f22, REC)
