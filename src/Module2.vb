@@ -124,10 +124,10 @@ Module Module2
         K3 = New StringFormat()
         K3.Alignment = StringAlignment.Far
         PageCount = PageCount + 1
-        DrawXX = CInt(Leftmerge - lm)     'lmは１と２ページの左マージンの差
-        DrawYY = CInt(UpMerge - tm)  '1頁上マージン   tmは１と２ページの上マージンの差
-        X1 = CInt(Leftmerge - lm)
-        MaxY = CInt(UpMerge - tm)
+        DrawXX = Leftmerge - lm     'lmは１と２ページの左マージンの差
+        DrawYY = UpMerge - tm  '1頁上マージン   tmは１と２ページの上マージンの差
+        X1 = Leftmerge - lm
+        MaxY = UpMerge - tm
         ' Every row is printed at the height of row 0.
         RowHeight = CSng(G.Rows(0).Height * 0.9) * HabaRatio  '--行の高さ
 
@@ -137,7 +137,7 @@ Module Module2
 
         If prtDate = True Then
             ' The date's left edge is guessed at 6 units per character from the right margin.
-            e.Graphics.DrawString(PrtDateTime, PrtFont, Brushes.Black, CInt(e.MarginBounds.Right - lm - Len(PrtDateTime) * 6), CInt(20 - lm))
+            e.Graphics.DrawString(PrtDateTime, PrtFont, Brushes.Black, e.MarginBounds.Right - lm - Len(PrtDateTime) * 6, 20 - lm)
         End If
 
         '--title-----
@@ -252,7 +252,7 @@ Module Module2
         For Itemp = PrintPropIndex To G.Rows.Count - 1
             ' Hidden rows take no space on the page.
             If G.Rows(Itemp).Visible = False Then GoTo GRows60
-            DrawXX = CInt(Leftmerge - lm)     '--1行の頭
+            DrawXX = Leftmerge - lm     '--1行の頭
 
             For S1 = 0 To G.Columns.Count - 1    '--下太線
                 ' StLine(row) is the column where the rule above the row starts. If it is not
@@ -265,7 +265,7 @@ Module Module2
                 End If
             Next S1
 
-            DrawXX = CInt(Leftmerge - lm)     '--1行の頭
+            DrawXX = Leftmerge - lm     '--1行の頭
             For S1 = 0 To G.Columns.Count - 1    '--CELL
                 If G.Columns(S1).Visible = True Then
 
@@ -424,13 +424,11 @@ GRows65:
 
     Public Function PaperSizeSet(ByVal P As PrintDocument, ByVal PS As Drawing.Printing.PaperKind) As Boolean
         Dim p_Size As PaperSize
-        Dim PS1 As PaperKind
-        PS1 = PS
         PaperSizeSet = False
         ' When several sizes match, the last one wins. If none match, the result is False and the
         ' page settings stay as they were.
         For Each p_Size In P.PrinterSettings.PaperSizes
-            If p_Size.Kind = PS1 Then
+            If p_Size.Kind = PS Then
                 P.DefaultPageSettings.PaperSize = p_Size
                 PaperSizeSet = True
             End If
@@ -475,7 +473,7 @@ GRows65:
         K3 = New StringFormat()
         RowBold(1) = 1
         ColBold(1) = 1
-        X1 = CInt(Leftmerge - lm)
+        X1 = Leftmerge - lm
         Frpoint = X1
         DrawYY = y + RowHeight
         e.Graphics.DrawString(temp, TitleFont, Brushes.Black, X1, y - RowHeight)
